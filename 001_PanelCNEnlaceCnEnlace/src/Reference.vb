@@ -289,6 +289,11 @@ Public Class ConsultaExtractoCompletedEventArgs
     End Property
 End Class
 
+''' <summary>
+''' The web reference tool generates this file, as the GeneratedCode attribute marks. Updating
+''' the reference rewrites it, so hand edits here are lost. Put changes in the handlers that
+''' attach to these delegates instead.
+''' </summary>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9221.0")>  _
 Public Delegate Sub ConsultaAcumuladosCompletedEventHandler(ByVal sender As Object, ByVal e As ConsultaAcumuladosCompletedEventArgs)
 
@@ -955,6 +960,10 @@ Public Class GrabarContaSec3CompletedEventArgs
     End Property
 End Class
 
+''' <summary>
+''' The three posting variants each have their own delegate and args type. Attaching a handler
+''' to the wrong one is caught only where the event is wired, not here.
+''' </summary>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9221.0")>  _
 Public Delegate Sub GrabarContaSec2CompletedEventHandler(ByVal sender As Object, ByVal e As GrabarContaSec2CompletedEventArgs)
 
