@@ -14,8 +14,8 @@ Imports System.Xml
 Public Class PanelPruebas
     Inherits System.Web.UI.Page
 
-    Private Const URL_SERVICIO As String =
-        "https://www.conta.net/contanet/cnenlace.asmx"
+    Private Shared ReadOnly URL_SERVICIO As String =
+        System.Configuration.ConfigurationManager.AppSettings("UrlServicio")
 
     ''' <summary>
     ''' This runs on the first request only. It restores the user name, reloads the folders when a
