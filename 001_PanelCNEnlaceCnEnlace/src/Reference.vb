@@ -7,6 +7,12 @@ Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
 
+''' <summary>
+''' The web reference tool generates this file, as the GeneratedCode attribute marks. Updating
+''' the reference rewrites it, so hand edits here are lost. Put changes in the handlers that
+''' attach to these delegates instead.
+''' </summary>
+
 
 ''' <summary>
 ''' A handler for the CNWebService completion must match this signature. sender is the object
@@ -289,11 +295,6 @@ Public Class ConsultaExtractoCompletedEventArgs
     End Property
 End Class
 
-''' <summary>
-''' The web reference tool generates this file, as the GeneratedCode attribute marks. Updating
-''' the reference rewrites it, so hand edits here are lost. Put changes in the handlers that
-''' attach to these delegates instead.
-''' </summary>
 <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.8.9221.0")>  _
 Public Delegate Sub ConsultaAcumuladosCompletedEventHandler(ByVal sender As Object, ByVal e As ConsultaAcumuladosCompletedEventArgs)
 
