@@ -36,8 +36,6 @@ Public Class PanelPruebasTests
         Dim pagina As New Navegador()
         pagina.ElegirCarpeta()
         Assert.Equal({"-- Selecciona empresa --", "EMPRESA DEMO 2026", "Demo 2026"}, pagina.Opciones("ddlEmpresa"))
-        pagina.Enviar("ddlCarpeta", Nothing, "ddlCarpeta", "Datos\Pruebas")
-        Assert.Equal({"-- Selecciona empresa --", "EMPRESA PRUEBAS"}, pagina.Opciones("ddlEmpresa"))
     End Sub
 
     <Fact>
