@@ -85,8 +85,8 @@ Public Class PanelPruebas
             Dim servicio As New CnEnlace.CNEnlace()
             servicio.Url = URL_SERVICIO
             ' Both session values must be set here. Any exception, including a missing value or
-            ' XML that does not load, ends the load silently, and the list keeps the items added
-            ' before the failure.
+            ' XML that does not load, ends the load with an alert, and the list keeps the items
+            ' added before the failure.
             Dim usuario As String = Session("usuario").ToString()
             Dim pasw As String = Session("pasw").ToString()
             Dim resultado As String = servicio.ConsultaCarpetas(usuario, pasw)
@@ -131,6 +131,8 @@ Public Class PanelPruebas
                 End If
             End If
         Catch ex As Exception
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(),
+                "alerta", "alert('No se pudieron cargar las carpetas: " & System.Web.HttpUtility.JavaScriptStringEncode(ex.Message) & "');", True)
         End Try
     End Sub
 
@@ -192,6 +194,8 @@ Public Class PanelPruebas
                 If li IsNot Nothing Then ddlEmpresa.SelectedValue = Session("empresa").ToString()
             End If
         Catch ex As Exception
+            ScriptManager.RegisterStartupScript(Me, Me.GetType(),
+                "alerta", "alert('No se pudieron cargar las empresas: " & System.Web.HttpUtility.JavaScriptStringEncode(ex.Message) & "');", True)
         End Try
     End Sub
 
