@@ -575,7 +575,8 @@ Public Class PanelPruebas
         Dim esError As Boolean = resultado.ToUpper().StartsWith("ERROR")
         ' This is the raw count of '|'-separated pieces, so empty pieces count too. "A|B|" gives
         ' 3, and an empty answer gives 1. The tables built in FormatearResultado skip empty
-        ' pieces.
+        ' pieces. Answers of several records count their '~'-separated records instead (after
+        ' ArchivoConsultar's line of field names), and ConsultaExtracto its movement keys.
         Dim numElementos As Integer = resultado.Split("|"c).Length
         ' The user-supplied values are HTML-encoded once here, and every message below
         ' concatenates these encoded copies. Encoding them again would show entities as literal
@@ -610,7 +611,7 @@ Public Class PanelPruebas
                 Return intro & "buscando cuenta <strong>" & param1 & "</strong> con NIF <strong>" & param2 & "</strong>. Se encontró la cuenta con todos sus datos."
             Case "ConsultaCuentaTitulo"
                 If esError Then Return intro & "buscando título <strong>" & param2 & "</strong>. No se encontró ninguna cuenta con esos datos."
-                Return intro & "buscando título <strong>" & param2 & "</strong>. Se encontraron <strong>" & numElementos & " resultado(s)</strong>."
+                Return intro & "buscando título <strong>" & param2 & "</strong>. Se encontraron <strong>" & resultado.Split("~"c).Length & " resultado(s)</strong>."
             Case "ConsultaDatosCuenta"
                 If esError Then Return intro & "con NIF <strong>" & param1 & "</strong>. No se encontró ninguna cuenta con ese NIF."
                 Return intro & "con NIF <strong>" & param1 & "</strong>. Se encontró la cuenta con todos los datos del titular."
@@ -622,14 +623,14 @@ Public Class PanelPruebas
                 Return intro & "verificando <strong>" & param1 & "</strong>. Respuesta inesperada del servidor."
             Case "ConsultaExtracto"
                 If esError Then Return intro & "en cuenta <strong>" & param1 & "</strong>. Verifica que la cuenta existe y la fecha tiene el formato correcto (dd/mm/aa)."
-                Return intro & "en cuenta <strong>" & param1 & "</strong> desde <strong>" & param2 & "</strong>. Se obtuvieron <strong>" & numElementos & " movimiento(s)</strong>."
+                Return intro & "en cuenta <strong>" & param1 & "</strong> desde <strong>" & param2 & "</strong>. Se obtuvieron <strong>" & Regex.Matches(resultado, "\d{10}#").Count & " movimiento(s)</strong>."
             Case "ConsultaAcumulados"
                 If esError Then Return intro & "en cuenta <strong>" & param1 & "</strong>. Verifica que el número de cuenta es correcto."
                 Return intro & "en cuenta <strong>" & param1 & "</strong>. Se obtuvieron los totales acumulados: debe, haber y saldo."
             Case "ArchivoConsultar"
                 Dim filtroTexto As String = If(Not String.IsNullOrEmpty(param2), " con filtro <strong>" & param2 & "</strong>", "")
                 If esError Then Return intro & "en tabla <strong>" & param1 & "</strong>" & filtroTexto & ". Verifica el nombre de tabla y el filtro."
-                Return intro & "en tabla <strong>" & param1 & "</strong>" & filtroTexto & ". Se obtuvieron <strong>" & numElementos & " registro(s)</strong>."
+                Return intro & "en tabla <strong>" & param1 & "</strong>" & filtroTexto & ". Se obtuvieron <strong>" & (resultado.Split("~"c).Length - 1) & " registro(s)</strong>."
             Case Else
                 Return "Operación completada."
         End Select
