@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Serves the site (002_PanelCNEnlace/src) at http://localhost:8080/ and the stand-in for the
+# Serves the site (src/PanelCNEnlace) at http://localhost:8080/ and the stand-in for the
 # service (stubs/CnEnlace) at /servicio: fastcgi-mono-server4 on
 # 127.0.0.1:9000 behind nginx on 127.0.0.1:8080. It does not build: run `dotnet build` first.
 # It stays in the foreground and stops both servers when it ends or is sent TERM.
@@ -26,7 +26,7 @@ http {
   }
 }
 CONF
-fastcgi-mono-server4 /applications=/:"$root/002_PanelCNEnlace/src",/servicio:"$root/stubs/CnEnlace" /socket=tcp:127.0.0.1:9000 &
+fastcgi-mono-server4 /applications=/:"$root/src/PanelCNEnlace",/servicio:"$root/stubs/CnEnlace" /socket=tcp:127.0.0.1:9000 &
 mono_pid=$!
 nginx -c "$tmp/nginx.conf" &
 nginx_pid=$!
