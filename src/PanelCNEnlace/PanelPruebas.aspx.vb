@@ -534,7 +534,7 @@ Public Class PanelPruebas
                 ' The total counts the rows written, not the blocks produced by the split.
                 sb.Append("<tr style='background:#f0f3f8;border-top:2px solid #1a6fa8;'>")
                 sb.Append("<td colspan='5' style='padding:6px 8px;font-weight:bold;font-size:11px;color:#1e3558;'>")
-                sb.Append("Total de movimientos: " & CStr(fila) & "</td>")
+                sb.Append("Total de movimientos: " & fila & "</td>")
                 sb.Append("<td colspan='3'></td></tr>")
                 sb.Append("</table></div>")
                 sb.Append("<div style='margin-top:12px;text-align:right;'>")
